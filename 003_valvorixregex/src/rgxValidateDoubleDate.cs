@@ -1,0 +1,84 @@
+using System;
+using System.Text.RegularExpressions;
+using System.Collections;
+
+using System.Reflection.Emit;
+
+namespace valvorix.regex {
+internal partial class rgxValidateDoubleDateRunner6: RegexRunner {
+	/// <summary>
+	/// The pattern is anchored with ^, so a match can only begin at the start of the text; any
+	/// later start position gives up at once.
+	/// </summary>
+	protected override bool FindFirstChar() {
+		if ( runtextpos > runtextbeg ) {
+			// Moving runtextpos to the end stops the scan from trying further start positions.
+			runtextpos = runtextend;
+			return false;
+			}
+
+		return true;
+		}
+
+	protected override void InitTrackCount() {
+		// Backtracking stack size handed to the base runner; it can grow past this if needed.
+		runtrackcount = 324;
+		}
+
+	}
+
+internal class rgxValidateDoubleDateFactory6: RegexRunnerFactory {
+	override protected RegexRunner CreateInstance()  {
+		return new rgxValidateDoubleDateRunner6();
+		}
+
+
+	}
+public class rgxValidateDoubleDate: Regex {
+	public rgxValidateDoubleDate() {
+		// If a year group matched, the text must end with a slash and one or two digits as newyear
+		// (e.g. "1712/13"); otherwise the literal "No" must follow.
+		pattern = "^(?ni:((?<year>((?<century>(?:_|[0-9])?(?:_|[0-9])?)(?:_|[0-9])?(?:_|[0-9]))|\\*)|(?<month>((?<monthname>(\\*|(?:J|j)an(uary)?|" +
+		"(?:F|f)eb(ruary)?|(?:M|m)a(r(ch)?|y)|(?:A|a)pr(il)?|(?:J|j)u((ly?)|(ne?))|(?:A|a)ug(ust)?|(?:O|o)ct(ober)?|((?:S|s)ept?|(?:N|n)ov|(?:D|d)ec)(ember)?" +
+		")))|((?<monthnumber>1[012]|0?[1-9])))(?<sep2>[-/ .]*)?(?<year>((?<century>(?:_|[0-9])?(?:_|[0-9])?)(?:_|[0-9])?(?:_|[0-9]))|\\*)|(?<days>(31(?<suffix>st)?" +
+		"(?!(\\ ((?:F|f)eb(ruary)?|(?:A|a)pr(il)?|(?:J|j)une?|((?:S|s)ep(?=\\b|t)t?|(?:N|n)ov)(ember)?))|[ -/.]{0,2}(0?[2469]|11)))|((30|29)(?<suffix>th)?(?!((\\ (?:F" +
+		"|f)eb(ruary)?)|([ -/.]{0,2}0?2))))|(29(?<suffix>th)?(?=(([ -/.]{0,2}(?:F|f)eb(ruary)?[ -/.]{0,2})|([ -/.]{0,2}0?2[ -/.]{0,2}))(((1[5-9]|[2-9]\\d)(0[48]|" +
+		"[2468][048]|[13579][26])|((16|[2468][048]|[3579][26])00)))))|(?<suffix>(?=\\d\\d?[nrst][dht]\\ [JFMASOND])(\\b2?(1st|2nd|3rd|[4-8]th)|20th|1\\dth\\b)|((0?[1" +
+		"-9])|1\\d|2[0-8]))|\\*|[0123]_|_\\d)(?<sep1>[-/ .]+)?(?<month>((?<monthnumber>1[012]|0?[1-9]))|((?<monthname>(\\*|(?:J|j)an(uary)?|(?:F|f)eb(ruary)?|(?:M|m)" +
+		"a(r(ch)?|y)|(?:A|a)pr(il)?|(?:J|j)u((ly?)|(ne?))|(?:A|a)ug(ust)?|(?:O|o)ct(ober)?|((?:S|s)ept?|(?:N|n)ov|(?:D|d)ec)(ember)?)))))(?<sep2>[-/ .]*)?(?<year>" +
+		"((?<century>(?:_|[0-9])?(?:_|[0-9])?)(?:_|[0-9])?(?:_|[0-9]))|\\*)))(?(year)/(?<newyear>\\d{1,2})|No)$";
+		// ExplicitCapture means only the named groups capture, which is why capsize is 11 (group 0
+		// plus ten names).
+		roptions = RegexOptions.IgnoreCase | RegexOptions.ExplicitCapture | RegexOptions.Compiled | RegexOptions.Singleline;
+		factory = new rgxValidateDoubleDateFactory6();
+		capnames = new Hashtable();
+		capslist = new String[11];
+		// These numbers must agree with capslist below, which maps each number back to its name.
+		capnames.Add("suffix", 8);
+		capnames.Add("month", 3);
+		capnames.Add("century", 2);
+		capnames.Add("sep1", 9);
+		capnames.Add("0", 0);
+		capnames.Add("days", 7);
+		capnames.Add("monthname", 4);
+		capnames.Add("monthnumber", 5);
+		capnames.Add("sep2", 6);
+		capnames.Add("newyear", 10);
+		capnames.Add("year", 1);
+		capslist[0] = "0";
+		capslist[1] = "year";
+		capslist[2] = "century";
+		capslist[3] = "month";
+		capslist[4] = "monthname";
+		capslist[5] = "monthnumber";
+		capslist[6] = "sep2";
+		capslist[7] = "days";
+		capslist[8] = "suffix";
+		capslist[9] = "sep1";
+		capslist[10] = "newyear";
+		capsize = 11;
+		InitializeReferences();
+		}
+	}
+
+}
