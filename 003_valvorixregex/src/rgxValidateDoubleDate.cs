@@ -45,7 +45,7 @@ public class rgxValidateDoubleDate: Regex {
 		"|f)eb(ruary)?)|([ -/.]{0,2}0?2))))|(29(?<suffix>th)?(?=(([ -/.]{0,2}(?:F|f)eb(ruary)?[ -/.]{0,2})|([ -/.]{0,2}0?2[ -/.]{0,2}))(((1[5-9]|[2-9]\\d)(0[48]|" +
 		"[2468][048]|[13579][26])|((16|[2468][048]|[3579][26])00)))))|(?<suffix>(?=\\d\\d?[nrst][dht]\\ [JFMASOND])(\\b2?(1st|2nd|3rd|[4-8]th)|20th|1\\dth\\b)|((0?[1" +
 		"-9])|1\\d|2[0-8]))|\\*|[0123]_|_\\d)(?<sep1>[-/ .]+)?(?<month>((?<monthnumber>1[012]|0?[1-9]))|((?<monthname>(\\*|(?:J|j)an(uary)?|(?:F|f)eb(ruary)?|(?:M|m)" +
-		"a(r(ch)?|y)|(?:A|a)pr(il)?|(?:J|j)u((ly?)|(ne?))|(?:A|a)ug(ust)?|(?:O|o)ct(ober)?|((?:S|s)ept?|(?:N|n)ov|(?:D|d)ec)(ember)?)))))(?<sep2>[-/ .]*)?(?<year>" +
+		"a(r(ch)?|y)|(?:A|a)pr(il)?|(?:J|j)u((ly?)|(ne?))|(?:A|a)ug(ust)?|(?:O|o)ct(ober)?|((?:S|s)ept?|(?:N|n)ov|(?:D|d)ec)(ember)?))))(?<sep2>[-/ .]*)?(?<year>" +
 		"((?<century>(?:_|[0-9])?(?:_|[0-9])?)(?:_|[0-9])?(?:_|[0-9]))|\\*)))(?(year)/(?<newyear>\\d{1,2})|No)$";
 		// ExplicitCapture means only the named groups capture, which is why capsize is 11 (group 0
 		// plus ten names).
