@@ -24,13 +24,13 @@ namespace valvorix.regex
         }
     }
 
-    internal partial class rgxValidateDateRunner5 {
+    internal partial class rgxValidateDateRunner {
         protected override void Go() {
             runtextpos = FrameworkRunner.Go(runregex, runtext, runtextbeg, runtextend, runtextpos, Capture);
         }
     }
 
-    internal partial class rgxValidateDoubleDateRunner6 {
+    internal partial class rgxValidateDoubleDateRunner {
         protected override void Go() {
             runtextpos = FrameworkRunner.Go(runregex, runtext, runtextbeg, runtextend, runtextpos, Capture);
         }

@@ -3,7 +3,7 @@ namespace valvorix.regex
     using System.Collections;
     using System.Text.RegularExpressions;
 
-    internal partial class rgxValidateDateRunner5 : RegexRunner {
+    internal partial class rgxValidateDateRunner : RegexRunner {
         protected override bool FindFirstChar() {
             if ((this.runtextpos > this.runtextbeg)) {
                 this.runtextpos = this.runtextend;
@@ -17,9 +17,9 @@ namespace valvorix.regex
         }
     }
 
-    internal class rgxValidateDateFactory5 : RegexRunnerFactory {
+    internal class rgxValidateDateFactory : RegexRunnerFactory {
         protected override RegexRunner CreateInstance() {
-            return new rgxValidateDateRunner5();
+            return new rgxValidateDateRunner();
         }
     }
 
@@ -29,7 +29,7 @@ namespace valvorix.regex
             roptions = ((System.Text.RegularExpressions.RegexOptions.IgnoreCase 
                         | (System.Text.RegularExpressions.RegexOptions.ExplicitCapture 
                         | (System.Text.RegularExpressions.RegexOptions.Compiled | System.Text.RegularExpressions.RegexOptions.Singleline))));
-            factory = new rgxValidateDateFactory5();
+            factory = new rgxValidateDateFactory();
             capnames = new Hashtable();
             capnames.Add("suffix", 8);
             capnames.Add("month", 3);

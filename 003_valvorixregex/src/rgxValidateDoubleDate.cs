@@ -5,7 +5,7 @@ using System.Collections;
 using System.Reflection.Emit;
 
 namespace valvorix.regex {
-internal partial class rgxValidateDoubleDateRunner6: RegexRunner {
+internal partial class rgxValidateDoubleDateRunner: RegexRunner {
 	/// <summary>
 	/// The pattern is anchored with ^, so a match can only begin at the start of the text; any
 	/// later start position gives up at once.
@@ -27,9 +27,9 @@ internal partial class rgxValidateDoubleDateRunner6: RegexRunner {
 
 	}
 
-internal class rgxValidateDoubleDateFactory6: RegexRunnerFactory {
+internal class rgxValidateDoubleDateFactory: RegexRunnerFactory {
 	override protected RegexRunner CreateInstance()  {
-		return new rgxValidateDoubleDateRunner6();
+		return new rgxValidateDoubleDateRunner();
 		}
 
 
@@ -50,7 +50,7 @@ public class rgxValidateDoubleDate: Regex {
 		// ExplicitCapture means only the named groups capture, which is why capsize is 11 (group 0
 		// plus ten names).
 		roptions = RegexOptions.IgnoreCase | RegexOptions.ExplicitCapture | RegexOptions.Compiled | RegexOptions.Singleline;
-		factory = new rgxValidateDoubleDateFactory6();
+		factory = new rgxValidateDoubleDateFactory();
 		capnames = new Hashtable();
 		capslist = new String[11];
 		// These numbers must agree with capslist below, which maps each number back to its name.
