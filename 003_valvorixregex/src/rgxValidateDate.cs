@@ -5,7 +5,7 @@ namespace valvorix.regex
 
     internal partial class rgxValidateDateRunner : RegexRunner {
         protected override bool FindFirstChar() {
-            if ((this.runtextpos > this.runtextbeg)) {
+            if (this.runtextpos > this.runtextbeg) {
                 this.runtextpos = this.runtextend;
                 return false;
             }
@@ -26,9 +26,7 @@ namespace valvorix.regex
     public class rgxValidateDate : Regex {
         public rgxValidateDate() {
             pattern = "^(?ni:((?<year>((?<century>(?:_|[0-9])?(?:_|[0-9])?)(?:_|[0-9])?(?:_|[0-9]))|\\*)|(?<month>((?<monthname>(\\*|(?:J|j)an(uary)?|(?:F|f)eb(ruary)?|(?:M|m)a(r(ch)?|y)|(?:A|a)pr(il)?|(?:J|j)u((ly?)|(ne?))|(?:A|a)ug(ust)?|(?:O|o)ct(ober)?|((?:S|s)ept?|(?:N|n)ov|(?:D|d)ec)(ember)?)))|((?<monthnumber>1[012]|0?[1-9])))(?<sep2>[-/ .]*)?(?<year>((?<century>(?:_|[0-9])?(?:_|[0-9])?)(?:_|[0-9])?(?:_|[0-9]))|\\*)|(?<days>(31(?<suffix>st)?(?!(\\ ((?:F|f)eb(ruary)?|(?:A|a)pr(il)?|(?:J|j)une?|((?:S|s)ep(?=\\b|t)t?|(?:N|n)ov)(ember)?))|[ -/.]{0,2}(0?[2469]|11)))|((30|29)(?<suffix>th)?(?!((\\ (?:F|f)eb(ruary)?)|([ -/.]{0,2}0?2))))|(29(?<suffix>th)?(?=(([ -/.]{0,2}(?:F|f)eb(ruary)?[ -/.]{0,2})|([ -/.]{0,2}0?2[ -/.]{0,2}))(((1[5-9]|[2-9]\\d)(0[48]|[2468][048]|[13579][26])|((16|[2468][048]|[3579][26])00)))))|(?<suffix>(?=\\d\\d?[nrst][dht]\\ [JFMASOND])(\\b2?(1st|2nd|3rd|[4-8]th)|20th|1\\dth\\b)|((0?[1-9])|1\\d|2[0-8]))|\\*|[0123]_|_\\d)(?<sep1>[-/ .]+)?(?<month>((?<monthnumber>1[012]|0?[1-9]))|((?<monthname>(\\*|(?:J|j)an(uary)?|(?:F|f)eb(ruary)?|(?:M|m)a(r(ch)?|y)|(?:A|a)pr(il)?|(?:J|j)u((ly?)|(ne?))|(?:A|a)ug(ust)?|(?:O|o)ct(ober)?|((?:S|s)ept?|(?:N|n)ov|(?:D|d)ec)(ember)?))))(?<sep2>[-/ .]*)?(?<year>((?<century>(?:_|[0-9])?(?:_|[0-9])?)(?:_|[0-9])?(?:_|[0-9]))|\\*)))$";
-            roptions = ((System.Text.RegularExpressions.RegexOptions.IgnoreCase 
-                        | (System.Text.RegularExpressions.RegexOptions.ExplicitCapture 
-                        | (System.Text.RegularExpressions.RegexOptions.Compiled | System.Text.RegularExpressions.RegexOptions.Singleline))));
+            roptions = RegexOptions.IgnoreCase | RegexOptions.ExplicitCapture | RegexOptions.Compiled | RegexOptions.Singleline;
             factory = new rgxValidateDateFactory();
             capnames = new Hashtable();
             capnames.Add("suffix", 8);

@@ -2,8 +2,6 @@ using System;
 using System.Text.RegularExpressions;
 using System.Collections;
 
-using System.Reflection.Emit;
-
 namespace valvorix.regex {
 internal partial class rgxValidateDoubleDateRunner: RegexRunner {
 	/// <summary>
